@@ -10,6 +10,7 @@
     <link href="../css/NSStyle.css" rel="stylesheet" type="text/css" />
     <script type="text/javascript" src="../jqueryui/js/jquery-1.9.0.js"></script>
     <script type="text/javascript" src="../jqueryui/js/jquery-ui-1.10.0.custom.js"></script>
+    <script type="text/javascript" src="../js/RadiologyReportReturn.js"></script>
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet" />
     <link type="text/css" href="../css/basic.css" rel="stylesheet" media="screen" />
     <link type="text/css" rel="Stylesheet" href="../CSS/bluestyle.css" />

@@ -9,6 +9,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class radiology_radiologyreportreturn_aspx
         Inherits Global.Radiology_RadiologyReportReturn
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
 
@@ -144,6 +145,7 @@ Namespace ASP
             parameterContainer.Controls(3).RenderControl(__w)
             parameterContainer.Controls(4).RenderControl(__w)
             __w.Write(vbCrLf & "    <script type=""text/javascript"" src=""../jqueryui/js/jquery-1.9.0.js""></script>" & vbCrLf & "    <script type=""text/javascript"" src=""../jqueryui/js/jquery-ui-1.10.0.custom.js""></script>" & vbCrLf & "    ")
+            __w.Write("<script type=""text/javascript"" src=""../js/RadiologyReportReturn.js""></script>" & vbCrLf & "    ")
             parameterContainer.Controls(5).RenderControl(__w)
             __w.Write(vbCrLf & "    ")
             parameterContainer.Controls(6).RenderControl(__w)
@@ -769,7 +771,8 @@ Namespace ASP
             Me.UpdParameter = panel
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control13))
             panel.ID = "UpdParameter"
-            CType(panel, IAttributeAccessor).SetAttribute("style", "margin-top:0px !important")
+            Dim attributes As IAttributeAccessor = TryCast(CObj(panel), IAttributeAccessor)
+            If attributes IsNot Nothing Then attributes.SetAttribute("style", "margin-top:0px !important")
             Me.__BuildControl__control31(panel.Triggers)
             Return panel
         End Function
