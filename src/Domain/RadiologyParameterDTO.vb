@@ -2,7 +2,7 @@ Namespace Cylaza.Sysatro.CAS.Domain
 
     Public Class RadiologyParameterDTO
         Public Property QueryBackDays As Integer
-        ' "Y" or "N": whether radiology orders are accepted before results are entered.
+        ' "Y" or "N"; "N" hides the page's Order No column.
         Public Property orderAcceptenceRequResultEntry As String
     End Class
 

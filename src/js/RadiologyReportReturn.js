@@ -27,22 +27,27 @@ $(document).ready(function () {
     ToDatePicker();
 });
 
-// Called by ASP.NET AJAX after every load and partial postback. Mono's CssStyleCollection.Remove leaves the
-// rendered style as it was, so the server's divDate.Style.Remove("display") for Patient Name is applied here.
-function pageLoad() {
-    $('#divDate').toggle($('#hidSearchType').val() == 'N');
-}
-
-$(document).on('change', '#cmbSearchType', function () {
-    var type = $(this).val();
-    $('#hidSearchType').val(type);
-    $('#lblSearchType').text($(this).find('option:selected').text());
+// The date fields show only for Patient Name, and typing is digits-only only for Bill#.
+function FollowSearchType() {
+    var type = $('#hidSearchType').val();
     $('#divDate').toggle(type == 'N');
     if (type == 'B')
         $('#txtSearchType').attr('onkeypress', 'return NumbersOnly(event);');
     else
         $('#txtSearchType').removeAttr('onkeypress');
+}
+
+// Called by ASP.NET AJAX after every load and partial postback: the server renders txtSearchType digits-only
+// whatever the type, and Mono's CssStyleCollection.Remove leaves divDate hidden for Patient Name.
+function pageLoad() {
+    FollowSearchType();
+}
+
+$(document).on('change', '#cmbSearchType', function () {
+    $('#hidSearchType').val($(this).val());
+    $('#lblSearchType').text($(this).find('option:selected').text());
     $('#txtSearchType').val('');
+    FollowSearchType();
 });
 
 $(document).on('click', '#tbReports input[id*=chkAll]', function () {
