@@ -45,7 +45,7 @@
         }); 
 
         $(document).ready(function () {
-            document.getElementById("txtSearchText").focus();
+            document.getElementById("txtSearchType").focus();
             $("#txtSearchType").autocomplete({
                 minLength: 0,
                 autofocus: true,

@@ -98,6 +98,7 @@ Partial Class Radiology_RadiologyReportReturn
         Dim lstReturn As New List(Of RadiologyReportReturnDTO)
         Dim Result As String
         Dim _genFun As New GenFunction
+        _genFun.CheckSession()
         For Each item In data
             Dim dto As New RadiologyReportReturnDTO
             dto.BmcSlno = item("bmcslno").Trim.ToString()

@@ -1,3 +1,4 @@
+Imports System.Text.RegularExpressions
 Imports Xunit
 
 Public Class SignInTests
@@ -14,6 +15,10 @@ Public Class SignInTests
         Assert.Equal(Date.Today.AddDays(-30).ToString("dd/MM/yyyy"), client.Value("txtFromDate"))
         Assert.Equal(Date.Today.ToString("dd/MM/yyyy"), client.Value("txtToDate"))
         Assert.Equal("-30", client.Value("hidBackDays"))
+        ' The page's ready script stops at an element it does not find.
+        For Each used As Match In Regex.Matches(client.Html, "getElementById\(""(\w+)""\)")
+            Assert.Contains("id=""" & used.Groups(1).Value & """", client.Html)
+        Next
     End Sub
 
 End Class

@@ -184,7 +184,7 @@ Namespace ASP
                 "        }); " & vbCrLf &
                 vbCrLf &
                 "        $(document).ready(function () {" & vbCrLf &
-                "            document.getElementById(""txtSearchText"").focus();" & vbCrLf &
+                "            document.getElementById(""txtSearchType"").focus();" & vbCrLf &
                 "            $(""#txtSearchType"").autocomplete({" & vbCrLf &
                 "                minLength: 0," & vbCrLf &
                 "                autofocus: true," & vbCrLf &
