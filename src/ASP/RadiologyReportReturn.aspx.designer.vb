@@ -587,8 +587,7 @@ Namespace ASP
             Dim Container As RepeaterItem
             Dim hidden As HtmlInputHidden = CType(sender, HtmlInputHidden)
             Container = CType(hidden.BindingContainer, RepeaterItem)
-            Dim dateFunctions As New GenFunction()
-            hidden.Value = Convert.ToString(dateFunctions.GetDateString(CDate(Container.DataItem("TSD_DELIVERYTIME")), "dd/MM/yyyy hh:mm:ss tt"), CultureInfo.CurrentCulture)
+            hidden.Value = Convert.ToString(New GenFunction().GetDateString(Container.DataItem("TSD_DELIVERYTIME"), "dd/MM/yyyy hh:mm:ss tt"), CultureInfo.CurrentCulture)
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -617,8 +616,7 @@ Namespace ASP
             Container = CType(literal.BindingContainer, RepeaterItem)
             literal.SetDataBoundString(0, Convert.ToString(Container.DataItem("SRC_RADORDERNO"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(1, Convert.ToString(Container.DataItem("BM_NO"), CultureInfo.CurrentCulture))
-            Dim billDateFunctions As New GenFunction()
-            literal.SetDataBoundString(2, Convert.ToString(billDateFunctions.GetDateString(CDate(Container.DataItem("BMD_DATE")), "dd/MM/yyyy"), CultureInfo.CurrentCulture))
+            literal.SetDataBoundString(2, Convert.ToString(New GenFunction().GetDateString(Container.DataItem("BMD_DATE"), "dd/MM/yyyy"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(3, Convert.ToString(Container.DataItem("PT_NO"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(4, Convert.ToString(Container.DataItem("SAC_ALIAS"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(5, Convert.ToString(Container.DataItem("PTC_NAME"), CultureInfo.CurrentCulture))
@@ -626,8 +624,7 @@ Namespace ASP
             literal.SetDataBoundString(7, Convert.ToString(Container.DataItem("FLC_DESC"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(8, Convert.ToString(Container.DataItem("FLN_USED"), CultureInfo.CurrentCulture))
             literal.SetDataBoundString(9, Convert.ToString(Container.DataItem("TSC_DELIVEREDTO"), CultureInfo.CurrentCulture))
-            Dim deliveryDateFunctions As New GenFunction()
-            literal.SetDataBoundString(10, Convert.ToString(deliveryDateFunctions.GetDateString(CDate(Container.DataItem("TSD_DELIVERYTIME")), "dd/MM/yyyy hh:mm tt"), CultureInfo.CurrentCulture))
+            literal.SetDataBoundString(10, Convert.ToString(New GenFunction().GetDateString(Container.DataItem("TSD_DELIVERYTIME"), "dd/MM/yyyy hh:mm tt"), CultureInfo.CurrentCulture))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -771,6 +768,7 @@ Namespace ASP
             Me.UpdParameter = panel
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control13))
             panel.ID = "UpdParameter"
+            ' Mono's UpdatePanel takes no attributes; through CObj the cast is checked at run time.
             Dim attributes As IAttributeAccessor = TryCast(CObj(panel), IAttributeAccessor)
             If attributes IsNot Nothing Then attributes.SetAttribute("style", "margin-top:0px !important")
             Me.__BuildControl__control31(panel.Triggers)
